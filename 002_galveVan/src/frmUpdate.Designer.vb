@@ -134,6 +134,7 @@ Partial Class frmUpdate
         '
         'BackgroundWorker1
         '
+        Me.BackgroundWorker1.WorkerSupportsCancellation = True
         '
         'pic_connect
         '

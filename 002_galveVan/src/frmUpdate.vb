@@ -27,7 +27,7 @@ Public Class frmUpdate
             Me.Label4.Text = "Download complete! Installation begin."
 
             Try
-                Process.Start("")
+                Process.Start(path)
             Catch ex As Exception
             End Try
 
@@ -66,7 +66,7 @@ Public Class frmUpdate
             Dim response As HttpWebResponse
 
             Try
-                request = WebRequest.Create("")
+                request = WebRequest.Create(My.Settings.UpdateUrl)
                 response = request.GetResponse()
             Catch ex As Exception
                 MessageBox.Show("An error occurred while trying to download the file." & vbCrLf & "Make sure that you are connected to the internet.", "Status", MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -157,18 +157,18 @@ Public Class frmUpdate
         For Each p As Process In System.Diagnostics.Process.GetProcesses
             Dim ChildProcess As String = p.ProcessName
 
-            If ChildProcess = "" Then
+            If ChildProcess = "App" Then
                 Try
-                    For Each ProcessToKill As Process In System.Diagnostics.Process.GetProcessesByName("")
+                    For Each ProcessToKill As Process In System.Diagnostics.Process.GetProcessesByName("App")
                         ProcessToKill.Kill()
                         ProcessToKill.Close()
                         ProcessToKill.Dispose()
                     Next
                 Catch Ex As Exception
                 End Try
-            ElseIf ChildProcess = "" Then
+            ElseIf ChildProcess = "brasaLin" Then
                 Try
-                    For Each ProcessToKill As Process In System.Diagnostics.Process.GetProcessesByName("")
+                    For Each ProcessToKill As Process In System.Diagnostics.Process.GetProcessesByName("brasaLin")
                         ProcessToKill.Kill()
                         ProcessToKill.Close()
                         ProcessToKill.Dispose()
@@ -183,7 +183,7 @@ Public Class frmUpdate
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Me.ProgressBar1.Visible = True
         Try
-            Dim pathstr As String = ""
+            Dim pathstr As String = My.Settings.UpdateFile
             path = pathstr
             Me.Label6.Text = "Connecting to server... Please wait..."
             Me.btnUpdate.Enabled = False
@@ -200,7 +200,7 @@ Public Class frmUpdate
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Me.ProgressBar1.Visible = True
         Try
-            Dim pathstr As String = ""
+            Dim pathstr As String = My.Settings.UpdateFile
             path = pathstr
             Me.Label6.Text = "Connecting to server... Please wait..."
             Me.btnUpdate.Enabled = False
