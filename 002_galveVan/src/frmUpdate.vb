@@ -183,8 +183,7 @@ Public Class frmUpdate
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Me.ProgressBar1.Visible = True
         Try
-            Dim pathstr As String = My.Settings.UpdateFile
-            path = pathstr
+            path = My.Settings.UpdateFile
             Me.Label6.Text = "Connecting to server... Please wait..."
             Me.btnUpdate.Enabled = False
             Me.btnCancel.Enabled = True
@@ -200,8 +199,7 @@ Public Class frmUpdate
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Me.ProgressBar1.Visible = True
         Try
-            Dim pathstr As String = My.Settings.UpdateFile
-            path = pathstr
+            path = My.Settings.UpdateFile
             Me.Label6.Text = "Connecting to server... Please wait..."
             Me.btnUpdate.Enabled = False
             Me.btnCancel.Enabled = True
