@@ -3,7 +3,6 @@ Imports System.Configuration.Install
 Imports System.IO
 Imports System.Data.SqlClient
 Imports System.text
-Imports brasaLin.brasaLin
 
 Partial Public Class brasaLin : Inherits System.ServiceProcess.ServiceBase
     ''' <summary>
